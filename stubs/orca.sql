@@ -4,7 +4,7 @@
 CREATE TABLE tbl_ptnum (
     hospnum   integer NOT NULL,
     ptid      bigint  NOT NULL,
-    ptnum     varchar(20) NOT NULL,
+    ptnum     text NOT NULL,
     PRIMARY KEY (hospnum, ptid),
     UNIQUE (hospnum, ptnum)
 );
@@ -12,21 +12,21 @@ CREATE TABLE tbl_ptnum (
 CREATE TABLE tbl_ptinf (
     hospnum    integer NOT NULL,
     ptid       bigint  NOT NULL,
-    kananame   varchar(100) NOT NULL DEFAULT '',
-    name       varchar(100) NOT NULL DEFAULT '',
-    sex        char(1) NOT NULL DEFAULT '',
-    birthday   char(8) NOT NULL DEFAULT '',
-    home_post  varchar(7) NOT NULL DEFAULT '',
-    home_adrs  varchar(200) NOT NULL DEFAULT '',
-    home_banti varchar(200) NOT NULL DEFAULT '',
-    home_tel1  varchar(15) NOT NULL DEFAULT '',
-    home_tel2  varchar(15) NOT NULL DEFAULT '',
-    setainusi  varchar(100) NOT NULL DEFAULT '',
-    zokugara   varchar(20) NOT NULL DEFAULT '',
-    job        varchar(40) NOT NULL DEFAULT '',
-    keitai_tel varchar(15) NOT NULL DEFAULT '',
-    fax        varchar(15) NOT NULL DEFAULT '',
-    email      varchar(100) NOT NULL DEFAULT '',
+    kananame   text NOT NULL DEFAULT '',
+    name       text NOT NULL DEFAULT '',
+    sex        text NOT NULL DEFAULT '',
+    birthday   text NOT NULL DEFAULT '',
+    home_post  text NOT NULL DEFAULT '',
+    home_adrs  text NOT NULL DEFAULT '',
+    home_banti text NOT NULL DEFAULT '',
+    home_tel1  text NOT NULL DEFAULT '',
+    home_tel2  text NOT NULL DEFAULT '',
+    setainusi  text NOT NULL DEFAULT '',
+    zokugara   text NOT NULL DEFAULT '',
+    job        text NOT NULL DEFAULT '',
+    keitai_tel text NOT NULL DEFAULT '',
+    fax        text NOT NULL DEFAULT '',
+    email      text NOT NULL DEFAULT '',
     PRIMARY KEY (hospnum, ptid)
 );
 
@@ -34,15 +34,15 @@ CREATE TABLE tbl_pthkninf (
     hospnum     integer NOT NULL,
     ptid        bigint  NOT NULL,
     hknid       integer NOT NULL,
-    hknnum      varchar(3) NOT NULL DEFAULT '',
-    hknjanum    varchar(8) NOT NULL DEFAULT '',
-    kigo        varchar(80) NOT NULL DEFAULT '',
-    num         varchar(80) NOT NULL DEFAULT '',
-    honkzkkbn   char(1) NOT NULL DEFAULT '',
-    hihknjaname varchar(100) NOT NULL DEFAULT '',
-    skkgetymd   char(8) NOT NULL DEFAULT '',
-    tekstymd    char(8) NOT NULL DEFAULT '',
-    tekedymd    char(8) NOT NULL DEFAULT '99999999',
+    hknnum      text NOT NULL DEFAULT '',
+    hknjanum    text NOT NULL DEFAULT '',
+    kigo        text NOT NULL DEFAULT '',
+    num         text NOT NULL DEFAULT '',
+    honkzkkbn   text NOT NULL DEFAULT '',
+    hihknjaname text NOT NULL DEFAULT '',
+    skkgetymd   text NOT NULL DEFAULT '',
+    tekstymd    text NOT NULL DEFAULT '',
+    tekedymd    text NOT NULL DEFAULT '99999999',
     PRIMARY KEY (hospnum, ptid, hknid)
 );
 
@@ -50,11 +50,11 @@ CREATE TABLE tbl_ptkohinf (
     hospnum   integer NOT NULL,
     ptid      bigint  NOT NULL,
     kohid     integer NOT NULL,
-    kohnum    varchar(3) NOT NULL DEFAULT '',
-    ftnjanum  varchar(8) NOT NULL DEFAULT '',
-    jkysnum   varchar(7) NOT NULL DEFAULT '',
-    tekstymd  char(8) NOT NULL DEFAULT '',
-    tekedymd  char(8) NOT NULL DEFAULT '99999999',
+    kohnum    text NOT NULL DEFAULT '',
+    ftnjanum  text NOT NULL DEFAULT '',
+    jkysnum   text NOT NULL DEFAULT '',
+    tekstymd  text NOT NULL DEFAULT '',
+    tekedymd  text NOT NULL DEFAULT '99999999',
     PRIMARY KEY (hospnum, ptid, kohid)
 );
 
