@@ -1,0 +1,116 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program as its Sub Main does (the VB application framework, on an STA thread of its
+''' own, so My.Application and the default forms are its own), continues the trial in the licence
+''' dialog as a user would, and lets a test act on the forms and answer the modal dialogs.
+''' </summary>
+Public Class ProgramRun
+    Implements IDisposable
+
+    Private Shared ReadOnly Timeout As TimeSpan = TimeSpan.FromSeconds(30)
+    Private ReadOnly uiThread As Threading.Thread
+
+    Public Sub New(ParamArray args As String())
+        uiThread = New Threading.Thread(Sub() ORCA_Patient_Copy.My.MyProject.Application.Run(args))
+        uiThread.SetApartmentState(Threading.ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        Click(WaitFor(Of frmKaniPass)().cmdTrial)
+        Closed(Of frmKaniPass)()
+    End Sub
+
+    ''' <summary>The stand-ins' settings, as a user enters them once; zip lookup off.</summary>
+    Public Shared Sub Configure()
+        For Each pair In {"IPAddress=127.0.0.1", "Port=5432", "DBName=orca", "User=orca", "Password=orca", "KanjyaKeta=6"}
+            SaveSetting(strAppName, "ORCA", pair.Split("="c)(0), pair.Split("="c)(1))
+        Next
+        For Each pair In {"Host=127.0.0.1", "Port=8000", "User=ormaster", "Password=ormaster"}
+            SaveSetting(strAppName, "ORCA_API", pair.Split("="c)(0), pair.Split("="c)(1))
+        Next
+        SaveSetting(strAppName, "ZipService", "Use", "0")
+    End Sub
+
+    Public ReadOnly Property Main As frmMain
+        Get
+            Return WaitFor(Of frmMain)()
+        End Get
+    End Property
+
+    Private Shared Function OpenForms() As Form()
+        Do
+            Try
+                Return Application.OpenForms.Cast(Of Form)().ToArray()
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+    End Function
+
+    ''' <summary>Waits until a form of type T is shown, and returns it.</summary>
+    Public Function WaitFor(Of T As Form)() As T
+        Dim limit As DateTime = DateTime.Now + Timeout
+        Do
+            Dim found As T = OpenForms().OfType(Of T)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible)
+            If found IsNot Nothing Then Return found
+            If DateTime.Now > limit Then Throw New TimeoutException(GetType(T).Name & " was not shown")
+            Threading.Thread.Sleep(50)
+        Loop
+    End Function
+
+    ''' <summary>Waits for a message box, closes it with its first button and returns its text.</summary>
+    Public Function Message() As String
+        Dim box As Form = WaitFor(Of Form)(Function(f) f.GetType().Name = "MessageBoxForm")
+        Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+        box.Invoke(Sub() box.DialogResult = DialogResult.OK)
+        Return text
+    End Function
+
+    Private Function WaitFor(Of T As Form)(ByVal match As Func(Of Form, Boolean)) As Form
+        Dim limit As DateTime = DateTime.Now + Timeout
+        Do
+            Dim found As Form = OpenForms().FirstOrDefault(Function(f) match(f) AndAlso f.IsHandleCreated AndAlso f.Visible)
+            If found IsNot Nothing Then Return found
+            If DateTime.Now > limit Then Throw New TimeoutException("no form was shown")
+            Threading.Thread.Sleep(50)
+        Loop
+    End Function
+
+    ''' <summary>True when no form of type T stays open within a few seconds.</summary>
+    Public Function Closed(Of T As Form)() As Boolean
+        For i As Integer = 1 To 100
+            If Not OpenForms().OfType(Of T)().Any(Function(f) f.Visible) Then Return True
+            Threading.Thread.Sleep(50)
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Runs an action on the program's thread and waits for it.</summary>
+    Public Sub Ui(ByVal action As Action)
+        Main.Invoke(action)
+    End Sub
+
+    Public Function Ui(Of TResult)(ByVal read As Func(Of TResult)) As TResult
+        Return CType(Main.Invoke(read), TResult)
+    End Function
+
+    ''' <summary>Clicks without waiting, as a modal dialog may open.</summary>
+    Public Sub Click(ByVal button As Button)
+        button.BeginInvoke(Sub() button.PerformClick())
+    End Sub
+
+    Public Sub Click(ByVal item As ToolStripMenuItem)
+        Main.BeginInvoke(Sub() item.PerformClick())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If uiThread.IsAlive Then
+            For Each f As Form In OpenForms().Reverse()
+                Try
+                    f.Invoke(Sub() f.Close())
+                Catch ex As Exception
+                End Try
+            Next
+            uiThread.Join(Timeout)
+        End If
+    End Sub
+End Class
