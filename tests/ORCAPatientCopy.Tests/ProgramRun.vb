@@ -10,14 +10,23 @@ Public Class ProgramRun
 
     Private Shared ReadOnly Timeout As TimeSpan = TimeSpan.FromSeconds(30)
     Private ReadOnly uiThread As Threading.Thread
+    Private ReadOnly shown As New Threading.ManualResetEventSlim()
+    Private mainForm As frmMain
 
     Public Sub New(ParamArray args As String())
-        uiThread = New Threading.Thread(Sub() ORCA_Patient_Copy.My.MyProject.Application.Run(args))
+        Me.New(True, args)
+    End Sub
+
+    Public Sub New(ByVal continueTrial As Boolean, ParamArray args As String())
+        uiThread = New Threading.Thread(Sub()
+                                            mainForm = ORCA_Patient_Copy.My.MyProject.Forms.frmMain
+                                            AddHandler mainForm.Shown, Sub() shown.Set()
+                                            ORCA_Patient_Copy.My.MyProject.Application.Run(args)
+                                        End Sub)
         uiThread.SetApartmentState(Threading.ApartmentState.STA)
         uiThread.IsBackground = True
         uiThread.Start()
-        Click(WaitFor(Of frmKaniPass)().cmdTrial)
-        Closed(Of frmKaniPass)()
+        If continueTrial Then Click(WaitFor(Of frmKaniPass)().cmdTrial)
     End Sub
 
     ''' <summary>The stand-ins' settings, as a user enters them once; zip lookup off.</summary>
@@ -31,9 +40,11 @@ Public Class ProgramRun
         SaveSetting(strAppName, "ZipService", "Use", "0")
     End Sub
 
+    ''' <summary>The main form, once its Load has run and it is shown.</summary>
     Public ReadOnly Property Main As frmMain
         Get
-            Return WaitFor(Of frmMain)()
+            If Not shown.Wait(Timeout) Then Throw New TimeoutException("frmMain was not shown")
+            Return mainForm
         End Get
     End Property
 
@@ -92,6 +103,14 @@ Public Class ProgramRun
     Public Function Ui(Of TResult)(ByVal read As Func(Of TResult)) As TResult
         Return CType(Main.Invoke(read), TResult)
     End Function
+
+    ''' <summary>Types text as key presses (WM_CHAR), as a keyboard without IME would.</summary>
+    Public Sub Type(ByVal box As Control, ByVal text As String)
+        Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each ch As Char In text
+            Ui(Sub() wndProc.Invoke(box, {System.Windows.Forms.Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)}))
+        Next
+    End Sub
 
     ''' <summary>Clicks without waiting, as a modal dialog may open.</summary>
     Public Sub Click(ByVal button As Button)
