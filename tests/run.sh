@@ -1,6 +1,8 @@
 #!/usr/bin/env bash
 # The README's test command: starts the stand-ins, builds, and runs the tests under mono with the
-# xunit console runner, on $DISPLAY or under Xvfb, with settings kept in a fresh home folder.
+# xunit console runner, on $DISPLAY or else on an Xvfb of its own with openbox (frmZipService
+# closes itself from Activated, which Mono raises only under a window manager), with settings
+# kept in a fresh home folder.
 set -e
 cd "$(dirname "$0")/.."
 bash stubs/stand-ins.sh
@@ -8,9 +10,16 @@ dotnet build -nologo -v q tests/ORCAPatientCopy.Tests/ORCAPatientCopy.Tests.vbpr
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 cd tests/ORCAPatientCopy.Tests/bin/Debug/net48
 export HOME=$(mktemp -d) MONO_IOMAP=all http_proxy=http://127.0.0.1:8000 no_proxy=127.0.0.1,localhost
-x=""; [ -n "${DISPLAY:-}" ] || x="xvfb-run -a -s -screen\ 0\ 1280x1024x24"
+if [ -z "${DISPLAY:-}" ]; then
+    export DISPLAY=:97
+    Xvfb $DISPLAY -screen 0 1280x1024x24 > /dev/null 2>&1 &
+    trap 'kill $! 2>/dev/null' EXIT
+    sleep 1
+    openbox > /dev/null 2>&1 &
+    sleep 1
+fi
 set +e
-$x mono "$runner" ORCAPatientCopy.Tests.dll -parallel none -noshadow "$@" | tee /tmp/xunit-out.txt
+mono "$runner" ORCAPatientCopy.Tests.dll -parallel none -noshadow "$@" | tee /tmp/xunit-out.txt
 rc=${PIPESTATUS[0]}
 sed -nE 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/p' /tmp/xunit-out.txt | tail -1 |
     { read t e f s && echo "$((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; }

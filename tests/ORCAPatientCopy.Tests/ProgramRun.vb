@@ -70,13 +70,14 @@ Public Class ProgramRun
 
     ''' <summary>Waits for a message box, closes it with its first button and returns its text.</summary>
     Public Function Message() As String
-        Dim box As Form = WaitFor(Of Form)(Function(f) f.GetType().Name = "MessageBoxForm")
+        Dim box As Form = WaitFor(Function(f) f.GetType().Name = "MessageBoxForm")
         Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
         box.Invoke(Sub() box.DialogResult = DialogResult.OK)
         Return text
     End Function
 
-    Private Function WaitFor(Of T As Form)(ByVal match As Func(Of Form, Boolean)) As Form
+    ''' <summary>Waits until a form that matches is shown (for Mono's own dialogs), and returns it.</summary>
+    Public Function WaitFor(ByVal match As Func(Of Form, Boolean)) As Form
         Dim limit As DateTime = DateTime.Now + Timeout
         Do
             Dim found As Form = OpenForms().FirstOrDefault(Function(f) match(f) AndAlso f.IsHandleCreated AndAlso f.Visible)
