@@ -12,6 +12,7 @@ Public Class ProgramRun
     Private ReadOnly uiThread As Threading.Thread
     Private ReadOnly shown As New Threading.ManualResetEventSlim()
     Private mainForm As frmMain
+    Private ReadOnly answered As New HashSet(Of Form)
 
     Public Sub New(ParamArray args As String())
         Me.New(True, args)
@@ -70,9 +71,13 @@ Public Class ProgramRun
 
     ''' <summary>Waits for a message box, closes it with its first button and returns its text.</summary>
     Public Function Message() As String
-        Dim box As Form = WaitFor(Function(f) f.GetType().Name = "MessageBoxForm")
+        Dim box As Form = WaitFor(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
+        answered.Add(box)
         Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
         box.Invoke(Sub() box.DialogResult = DialogResult.OK)
+        Do While OpenForms().Contains(box) AndAlso box.Visible
+            Threading.Thread.Sleep(20)
+        Loop
         Return text
     End Function
 
