@@ -259,7 +259,7 @@ Public Class frmMain
         strWeb = resMsg.Substring(intPnt + 26, 2)
 
         'ログファイル書き込み
-        strResultFile = "result.xml"
+        strResultFile = Get_AppPath2() & "\result.xml"
         System.IO.File.WriteAllText(strResultFile, resMsg)
 
         '閉じる

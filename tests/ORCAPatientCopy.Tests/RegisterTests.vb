@@ -11,11 +11,15 @@ Public Class RegisterTests
     <Fact>
     Public Sub Register_Copy_IsStored_AndTheResultIsLogged()
         ProgramRun.Configure()
+        ' Started from another folder: result.xml and the log still go beside the program.
+        Dim folder As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
         Using run As New ProgramRun("12")
             run.Ui(Sub() FillNewMember(run.Main, "2000/1/2"))
             run.Click(run.Main.cmdSend)
             Assert.Equal("正常に登録しました。", run.Message())
-            Dim result As String = IO.File.ReadAllText("result.xml")
+            Environment.CurrentDirectory = folder
+            Dim result As String = IO.File.ReadAllText(IO.Path.Combine(Get_AppPath(), "result.xml"))
             Assert.Contains("<Api_Result type=""string"">00</Api_Result>", result)
             Assert.Equal(result, IO.File.ReadAllText(IO.Path.Combine(Get_AppPath(), "log", DateTime.Today.ToString("yyyyMMdd"), "山田　次郎-Result.xml")))
             Dim number As String = Xml.Linq.XDocument.Parse(result).Descendants("Patient_ID").First().Value
