@@ -60,16 +60,10 @@ Public Class ProgramRun
 
     ''' <summary>Waits until a form of type T is shown, and returns it.</summary>
     Public Function WaitFor(Of T As Form)() As T
-        Dim limit As DateTime = DateTime.Now + Timeout
-        Do
-            Dim found As T = OpenForms().OfType(Of T)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible)
-            If found IsNot Nothing Then Return found
-            If DateTime.Now > limit Then Throw New TimeoutException(GetType(T).Name & " was not shown")
-            Threading.Thread.Sleep(50)
-        Loop
+        Return CType(WaitFor(Function(f) TypeOf f Is T), T)
     End Function
 
-    ''' <summary>Waits for a message box, closes it with its first button and returns its text.</summary>
+    ''' <summary>Waits for a message box not yet answered, answers it with OK and returns its text.</summary>
     Public Function Message() As String
         Dim box As Form = WaitFor(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
         answered.Add(box)
@@ -87,7 +81,7 @@ Public Class ProgramRun
         Do
             Dim found As Form = OpenForms().FirstOrDefault(Function(f) match(f) AndAlso f.IsHandleCreated AndAlso f.Visible)
             If found IsNot Nothing Then Return found
-            If DateTime.Now > limit Then Throw New TimeoutException("no form was shown")
+            If DateTime.Now > limit Then Throw New TimeoutException("the form was not shown")
             Threading.Thread.Sleep(50)
         Loop
     End Function
