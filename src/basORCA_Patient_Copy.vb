@@ -2,19 +2,19 @@ Module basORCA_Patient_Copy
     '設定の保存先（GetSetting/SaveSetting のアプリケーション名）
     Public Const strAppName As String = "ORCA_Patient_Copy"
 
-    'ORCA接続設定
-    Public strORCAIPAddress As String = ""
-    Public strORCAPort As String = "5432"
-    Public strORCADBName As String = "orca"
-    Public strORCAUser As String = "orca"
-    Public strORCAPasswd As String = ""
-    Public intORCAKanjyaKeta As Integer = 6
+    'ORCA接続設定（Get_Sys_ORCA2 が読み込む）
+    Public strORCAIPAddress As String
+    Public strORCAPort As String
+    Public strORCADBName As String
+    Public strORCAUser As String
+    Public strORCAPasswd As String
+    Public intORCAKanjyaKeta As Integer
 
-    'ORCA_API設定
-    Public strORCA_HOST As String = ""
-    Public strORCA_PORT As String = "8000"
-    Public strORCA_USER As String = ""
-    Public strORCA_PASSWD As String = ""
+    'ORCA_API設定（Get_Sys_ORCAAPI が読み込む）
+    Public strORCA_HOST As String
+    Public strORCA_PORT As String
+    Public strORCA_USER As String
+    Public strORCA_PASSWD As String
     Public Const strORCA_CONTENT_TYPE As String = "application/xml"
     Public intORCA_Send_Complete As Integer
 

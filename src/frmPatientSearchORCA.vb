@@ -28,6 +28,7 @@ Public Class frmPatientSearchORCA
             End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "氏名検索", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End Try
 
         If lstPatient.Items.Count = 0 Then
