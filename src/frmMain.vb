@@ -268,7 +268,7 @@ Public Class frmMain
         res.Close()
 
         '結果ログ表示
-        lngResult = Put_Result_Log(Get_AppPath2() & "\result.xml", txtName1.Text & "　" & txtName2.Text)
+        lngResult = Put_Result_Log(strResultFile, txtName1.Text & "　" & txtName2.Text)
 
         '結果判定
         Select Case strWeb
