@@ -92,6 +92,7 @@ Module basORCA_Patient_Copy
         Catch  ex As Exception
         End Try
 
+        Put_Result_Log = iRet
     End Function
 
     ''' <summary>

@@ -126,6 +126,7 @@ Public Class frmMain
         ' request body.
         srAPI_XML = New System.IO.StreamReader(strLog, System.Text.Encoding.GetEncoding("shift_jis"))
         XML_STR = srAPI_XML.ReadToEnd
+        srAPI_XML.Close()
 
         '追加患者情報
         XML_STR = XML_STR.Replace("患者番号", txtCode.Text)
@@ -359,7 +360,7 @@ Public Class frmMain
 
         Catch ex As Exception
             '接続失敗
-            If ex.Message.IndexOf("接続の確立に失敗") > 0 Then
+            If ex.Message.IndexOf("接続の確立に失敗") >= 0 Then
                 MessageBox.Show("ORCAに接続できません。", "ORCA接続エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 NpgsqlConnOpen = False
             Else

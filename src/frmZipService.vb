@@ -53,31 +53,39 @@ Public Class frmZipService
         Timer1.Interval = 100
 
         Dim objHttpRequest As HttpWebRequest
-        Dim objHttpResponse As HttpWebResponse
+        Dim objHttpResponse As HttpWebResponse = Nothing
         objHttpRequest = CType(WebRequest.Create("http://zip.cgis.biz/csv/zip.php?zn=" + tmpZip), HttpWebRequest)
-        ' レスポンス取得
-        objHttpResponse = CType(objHttpRequest.GetResponse(), HttpWebResponse)
+        Try
+            ' レスポンス取得
+            objHttpResponse = CType(objHttpRequest.GetResponse(), HttpWebResponse)
 
-        ' Shift JISで受ける場合は"Shift_JIS"を指定。
-        enc = System.Text.Encoding.GetEncoding("euc-jp")
-        ' レスポンスストリーム
-        stream = objHttpResponse.GetResponseStream()
-        ' ストリームリーダー
-        sr = New StreamReader(stream, enc)
-        ' レスポンスの読込
-        strContents = sr.ReadToEnd()
-        ' レスポンスのクローズ
-        objHttpResponse.Close()
+            ' Shift JISで受ける場合は"Shift_JIS"を指定。
+            enc = System.Text.Encoding.GetEncoding("euc-jp")
+            ' レスポンスストリーム
+            stream = objHttpResponse.GetResponseStream()
+            ' ストリームリーダー
+            sr = New StreamReader(stream, enc)
+            ' レスポンスの読込
+            strContents = sr.ReadToEnd()
+        Catch ex As Exception
+            ' A failed lookup is shown, and Timer1 closes the form with the address left as it is.
+            MsgBox("郵便番号を検索できません。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "郵便番号検索エラー")
+            Timer1.Start()
+            Exit Sub
+        Finally
+            ' レスポンスのクローズ
+            If objHttpResponse IsNot Nothing Then objHttpResponse.Close()
+        End Try
 
         strsyorikekka = strContents
         thisReturn = strsyorikekka.Split(","c)
-        ' With 10 or fewer fields, both options stay blank and intWWCount stays 0.
-        If thisReturn.Length > 10 Then
+        ' With 14 or fewer fields (no whole first address), both options stay blank and intWWCount stays 0.
+        If thisReturn.Length > 14 Then
 
 
-            ' Takes the single character after the opening quote of field 8. A value of 1 fills
-            ' only optZip1, and Activated then closes the form without waiting for a click.
-            intWWCount = Integer.Parse(thisReturn(8).Substring(1, 1))
+            ' Field 8 without its quotes is the number of hits. A value of 1 fills only optZip1,
+            ' and Activated then closes the form without waiting for a click.
+            intWWCount = Integer.Parse(thisReturn(8).Replace("""", ""))
 
             If intWWCount = 1 Then
                 ' Fields 13 and 14 are joined with their quotes removed, so "X" and "Y" become XY.
@@ -87,7 +95,8 @@ Public Class frmZipService
             Else
                 strZipWebServiceReturn = thisReturn(13).Replace("""", "") + thisReturn(14).Replace("""", "")
                 optZip1.Text = strZipWebServiceReturn
-                optZip2.Text = thisReturn(20).Replace("""", "") + thisReturn(21).Replace("""", "")
+                ' The second address (fields 20 and 21) is read only when the answer holds it.
+                If thisReturn.Length > 21 Then optZip2.Text = thisReturn(20).Replace("""", "") + thisReturn(21).Replace("""", "")
             End If
         End If
 

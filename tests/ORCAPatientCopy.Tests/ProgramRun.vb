@@ -112,8 +112,14 @@ Public Class ProgramRun
         Next
     End Sub
 
-    ''' <summary>Clicks without waiting, as a modal dialog may open.</summary>
+    ''' <summary>Clicks without waiting, as a modal dialog may open. Mono's PerformClick does nothing
+    ''' while the form is disabled, as it is for a moment after a message box closes, so this first
+    ''' waits until the button can take the click.</summary>
     Public Sub Click(ByVal button As Button)
+        Dim limit As DateTime = DateTime.Now + Timeout
+        Do Until CBool(button.Invoke(Function() button.CanSelect)) OrElse DateTime.Now > limit
+            Threading.Thread.Sleep(20)
+        Loop
         button.BeginInvoke(Sub() button.PerformClick())
     End Sub
 
