@@ -86,10 +86,11 @@ Public Class ProgramRun
         Loop
     End Function
 
-    ''' <summary>True when no form of type T stays open within a few seconds.</summary>
+    ''' <summary>True when no form of type T stays open within a few seconds. A dialog counts once its
+    ''' modal loop is over, so the lines after its caller's ShowDialog run before a test's next Ui.</summary>
     Public Function Closed(Of T As Form)() As Boolean
         For i As Integer = 1 To 100
-            If Not OpenForms().OfType(Of T)().Any(Function(f) f.Visible) Then Return True
+            If Not OpenForms().OfType(Of T)().Any(Function(f) f.Visible OrElse f.Modal) Then Return True
             Threading.Thread.Sleep(50)
         Next
         Return False
@@ -112,14 +113,8 @@ Public Class ProgramRun
         Next
     End Sub
 
-    ''' <summary>Clicks without waiting, as a modal dialog may open. Mono's PerformClick does nothing
-    ''' while the form is disabled, as it is for a moment after a message box closes, so this first
-    ''' waits until the button can take the click.</summary>
+    ''' <summary>Clicks without waiting, as a modal dialog may open.</summary>
     Public Sub Click(ByVal button As Button)
-        Dim limit As DateTime = DateTime.Now + Timeout
-        Do Until CBool(button.Invoke(Function() button.CanSelect)) OrElse DateTime.Now > limit
-            Threading.Thread.Sleep(20)
-        Loop
         button.BeginInvoke(Sub() button.PerformClick())
     End Sub
 
@@ -127,15 +122,19 @@ Public Class ProgramRun
         Main.BeginInvoke(Sub() item.PerformClick())
     End Sub
 
+    ''' <summary>Closes the program's forms until its thread ends. Mono at times ignores a Close just
+    ''' after a dialog, and at times keeps the loop running once the main form is gone; that loop is
+    ''' aborted, so that no two runs share the display.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        If uiThread.IsAlive Then
+        Dim limit As DateTime = DateTime.Now + Timeout
+        Do While uiThread.IsAlive AndAlso DateTime.Now < limit
             For Each f As Form In OpenForms().Reverse()
                 Try
                     f.Invoke(Sub() f.Close())
                 Catch ex As Exception
                 End Try
             Next
-            uiThread.Join(Timeout)
-        End If
+            If Not uiThread.Join(1000) AndAlso mainForm.IsDisposed Then uiThread.Abort()
+        Loop
     End Sub
 End Class
