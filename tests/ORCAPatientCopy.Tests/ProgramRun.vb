@@ -13,6 +13,7 @@ Public Class ProgramRun
     Private ReadOnly shown As New Threading.ManualResetEventSlim()
     Private mainForm As frmMain
     Private ReadOnly answered As New HashSet(Of Form)
+    Private ReadOnly shownForms As New HashSet(Of Form)
 
     Public Sub New(ParamArray args As String())
         Me.New(True, args)
@@ -80,17 +81,22 @@ Public Class ProgramRun
         Dim limit As DateTime = DateTime.Now + Timeout
         Do
             Dim found As Form = OpenForms().FirstOrDefault(Function(f) match(f) AndAlso f.IsHandleCreated AndAlso f.Visible)
-            If found IsNot Nothing Then Return found
+            If found IsNot Nothing Then
+                shownForms.Add(found)
+                Return found
+            End If
             If DateTime.Now > limit Then Throw New TimeoutException("the form was not shown")
             Threading.Thread.Sleep(50)
         Loop
     End Function
 
     ''' <summary>True when no form of type T stays open within a few seconds. A dialog counts once its
-    ''' modal loop is over, so the lines after its caller's ShowDialog run before a test's next Ui.</summary>
+    ''' modal loop is over, so the lines after its caller's ShowDialog run before a test's next Ui. Mono
+    ''' takes a closing dialog out of OpenForms while its loop still runs, so the dialogs that WaitFor
+    ''' returned are asked too.</summary>
     Public Function Closed(Of T As Form)() As Boolean
         For i As Integer = 1 To 100
-            If Not OpenForms().OfType(Of T)().Any(Function(f) f.Visible OrElse f.Modal) Then Return True
+            If Not OpenForms().Concat(shownForms).OfType(Of T)().Any(Function(f) f.Visible OrElse f.Modal) Then Return True
             Threading.Thread.Sleep(50)
         Next
         Return False
