@@ -230,10 +230,9 @@ Public Class frmMain
                 '代わりのレスポンスデータを取得
                 Dim errRes As System.Net.HttpWebResponse = _
                     CType(ex.Response, System.Net.HttpWebResponse)
-                Dim statusCode As Integer = CInt(errRes.StatusCode)
 
-                ' The error response is closed so its connection is released; the status code is
-                ' not shown to the user.
+                ' The error response is closed so its connection is released; its status is not
+                ' shown to the user.
                 errRes.Close()
             Else
                 Console.WriteLine(ex.Message)
@@ -440,8 +439,6 @@ Public Class frmMain
     End Sub
 
     Private Function Check_Data() As Integer
-
-        Dim lngResult As Integer = 1
 
         '戻り値
         Check_Data = 1

@@ -30,13 +30,11 @@ Public Class frmZipService
         Dim enc As Encoding
         ' ページのソースと文字コードを結果貯めるstring型変数
         Dim strContents As String
-        Dim intCount As Integer = 0
 
         Me.Icon = frmMain.Icon
         ' Cleared first so a short response leaves no earlier result behind.
         strZipWebServiceReturn = ""
 
-        Dim strsyorikekka As String
         Dim sr As System.IO.StreamReader
 
         Dim stream As Stream
@@ -77,8 +75,7 @@ Public Class frmZipService
             If objHttpResponse IsNot Nothing Then objHttpResponse.Close()
         End Try
 
-        strsyorikekka = strContents
-        thisReturn = strsyorikekka.Split(","c)
+        thisReturn = strContents.Split(","c)
         ' With 14 or fewer fields (no whole first address), both options stay blank and intWWCount stays 0.
         If thisReturn.Length > 14 Then
 
