@@ -111,7 +111,7 @@ Public Class frmMain
         Dim stmData As System.IO.Stream
 
         Dim strWeb As String
-        Dim strLog As String
+        Dim strSendBaseFile As String
         Dim dtOrca As DateTime
 
 
@@ -121,10 +121,10 @@ Public Class frmMain
         ' passes.
         If lngResult = 1 Then Exit Sub
 
-        strLog = Get_AppPath2() & "\SendBase2.xml"
+        strSendBaseFile = Get_AppPath2() & "\SendBase2.xml"
         ' The template file must be Shift_JIS. The filled text is re-encoded as UTF-8 for the
         ' request body.
-        srAPI_XML = New System.IO.StreamReader(strLog, System.Text.Encoding.GetEncoding("shift_jis"))
+        srAPI_XML = New System.IO.StreamReader(strSendBaseFile, System.Text.Encoding.GetEncoding("shift_jis"))
         XML_STR = srAPI_XML.ReadToEnd
         srAPI_XML.Close()
 
