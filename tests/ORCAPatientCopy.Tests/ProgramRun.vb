@@ -70,7 +70,7 @@ Public Class ProgramRun
         answered.Add(box)
         Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
         box.Invoke(Sub() box.DialogResult = DialogResult.OK)
-        Do While OpenForms().Contains(box) AndAlso box.Visible
+        Do While IsOpen(box)
             Threading.Thread.Sleep(20)
         Loop
         Return text
@@ -90,13 +90,18 @@ Public Class ProgramRun
         Loop
     End Function
 
-    ''' <summary>True when no form of type T stays open within a few seconds. A dialog counts once its
-    ''' modal loop is over, so the lines after its caller's ShowDialog run before a test's next Ui. Mono
-    ''' takes a closing dialog out of OpenForms while its loop still runs, so the dialogs that WaitFor
-    ''' returned are asked too.</summary>
+    ''' <summary>A form stays open until it is hidden and its modal loop is over, so the lines after its
+    ''' caller's ShowDialog run before a test's next Ui. Mono takes a closing dialog out of OpenForms
+    ''' while its loop still runs, so OpenForms alone can't tell.</summary>
+    Private Shared Function IsOpen(ByVal f As Form) As Boolean
+        Return f.Visible OrElse f.Modal
+    End Function
+
+    ''' <summary>True when no form of type T, shown now or returned by WaitFor, stays open within a few
+    ''' seconds.</summary>
     Public Function Closed(Of T As Form)() As Boolean
         For i As Integer = 1 To 100
-            If Not OpenForms().Concat(shownForms).OfType(Of T)().Any(Function(f) f.Visible OrElse f.Modal) Then Return True
+            If Not OpenForms().Concat(shownForms).OfType(Of T)().Any(AddressOf IsOpen) Then Return True
             Threading.Thread.Sleep(50)
         Next
         Return False
